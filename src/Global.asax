@@ -1,0 +1,1 @@
+<%@ Application Inherits="EditSample.MvcApplication" Language="VB" %>

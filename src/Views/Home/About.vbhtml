@@ -1,0 +1,1 @@
+<p>@ViewData("Message")</p>
