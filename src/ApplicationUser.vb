@@ -19,3 +19,7 @@ Public Class ApplicationUser
         Return userIdentity
     End Function
 End Class
+
+Public Class ApplicationDbContext
+    Inherits IdentityDbContext(Of ApplicationUser)
+End Class

@@ -10,7 +10,6 @@ Public Class SampleData
         persons.Add(New Person() With {.ID = 1, .Name = "Maria Anders", .Country = "Germany"})
         persons.Add(New Person() With {.ID = 2, .Name = "Ana Trujillo", .Country = "Mexico"})
         persons.Add(New Person() With {.ID = 3, .Name = "Thomas Hardy", .Country = "UK"})
-        persons.Add(New Person() With {.ID = 4, .Name = "Elizabeth Lincoln", .Country = "Canada"})
         Return persons.AsEnumerable()
     End Function
 End Class

@@ -1,5 +1,4 @@
-' Stand-in for ComponentOne's C1.Web.Mvc (served by no registry): binds a parameter from the request's JSON body.
-Imports System.Web.Script.Serialization
+' Stand-in for ComponentOne's C1.Web.Mvc, which no registry serves.
 
 Namespace Global.C1.Web.Mvc
     Public Class CollectionViewEditRequest(Of T)

@@ -1,6 +1,3 @@
-Imports System.Net.Http
-Imports Xunit
-
 Public Class HomeTests
     Private Const Door = "<td>18</td><td>36</td><td>2</td><td>No</td><td>648</td><td>3888</td>"
 
@@ -19,7 +16,7 @@ Public Class HomeTests
 
     <Fact>
     Public Sub PersonDetailShowsEveryField()
-        Assert.Contains("<dt>ID</dt><dd>4</dd><dt>Name</dt><dd>Elizabeth Lincoln</dd><dt>Country</dt><dd>Canada</dd>", GetPage("/Home/PersonDetail"))
+        Assert.Contains("<dt>ID</dt><dd>3</dd><dt>Name</dt><dd>Thomas Hardy</dd><dt>Country</dt><dd>UK</dd>", GetPage("/Home/PersonDetail"))
     End Sub
 
     <Fact>
