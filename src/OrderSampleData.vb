@@ -29,10 +29,7 @@ Public Class OrderDetail
 
     Public ReadOnly Property StyleName() As String
         Get
-            If Me.MatchingBack = 0 Then
-                Return "No"
-            End If
-            Return "Yes"
+            Return "Style " & Me.Style
         End Get
     End Property
     ''' <summary>

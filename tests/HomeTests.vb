@@ -1,5 +1,5 @@
 Public Class HomeTests
-    Private Const Door = "<td>18</td><td>36</td><td>2</td><td>No</td><td>648</td><td>3888</td>"
+    Private Const Door = "<td>Style 1</td><td>L</td><td>18</td><td>36</td><td>2</td><td>No</td><td>648</td><td>3888</td>"
 
     Public Shared Function NewClient() As HttpClient
         Return New HttpClient() With {.BaseAddress = New Uri(If(Environment.GetEnvironmentVariable("APP_URL"), "http://127.0.0.1:8080"))}
