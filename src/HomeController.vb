@@ -9,7 +9,7 @@ Public Class HomeController
     ''' lives only in memory and is rebuilt on restart, with new OrderIDs.
     ''' </summary>
     Private Shared Persons = SampleData.GetData()
-    Private Shared Orders = OrderSampleData2.GetDetails()
+    Private Shared Orders = OrderSampleData.GetDetails()
     Public Function Index() As ActionResult
         Return View(Persons)
     End Function

@@ -53,7 +53,7 @@ Public Class OrderDetail
     End Property
 End Class
 
-Public Class OrderSampleData2
+Public Class OrderSampleData
 
 
     ''' <summary>
