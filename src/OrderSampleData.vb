@@ -66,7 +66,7 @@ Public Class OrderSampleData
             .ID = 1, _
             .OrderID = Guid.NewGuid(), _
             .Hand = "L", _
-            .Style = CInt("1"), _
+            .Style = 1, _
             .Height = 18, _
             .Width = 36, _
             .Quantity = 2 _
@@ -75,7 +75,7 @@ Public Class OrderSampleData
             .ID = 2, _
             .OrderID = Guid.NewGuid(), _
             .Hand = "R", _
-            .Style = CInt("2"), _
+            .Style = 2, _
             .Height = 12, _
             .Width = 24, _
             .Quantity = 2 _
@@ -84,7 +84,7 @@ Public Class OrderSampleData
             .ID = 3, _
             .OrderID = Guid.NewGuid(), _
             .Hand = "R", _
-            .Style = CInt("5"), _
+            .Style = 5, _
             .Height = 18, _
             .Width = 48, _
             .Quantity = 2 _
@@ -93,7 +93,7 @@ Public Class OrderSampleData
             .ID = 4, _
             .OrderID = Guid.NewGuid(), _
             .Hand = "L", _
-            .Style = CInt("1"), _
+            .Style = 1, _
             .Height = 24, _
             .Width = 60, _
             .Quantity = 2 _
