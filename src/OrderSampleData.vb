@@ -99,7 +99,7 @@ Public Class OrderSampleData
             .Quantity = 2 _
         })
 
-        Return orderDetails.AsEnumerable()
+        Return orderDetails
     End Function
 
 End Class

@@ -10,6 +10,6 @@ Public Class SampleData
         persons.Add(New Person() With {.ID = 1, .Name = "Maria Anders", .Country = "Germany"})
         persons.Add(New Person() With {.ID = 2, .Name = "Ana Trujillo", .Country = "Mexico"})
         persons.Add(New Person() With {.ID = 3, .Name = "Thomas Hardy", .Country = "UK"})
-        Return persons.AsEnumerable()
+        Return persons
     End Function
 End Class
